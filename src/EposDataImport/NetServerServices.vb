@@ -1565,4 +1565,370 @@ Namespace EposDataImport
 
     End Class
 
+    '''<remarks/>
+    <System.SerializableAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server1.vendor.example/"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.4927")> _
+    Public Class COMPANY_RESULT
+
+        ''' <summary>
+        ''' The outcome of SetCompany, as one of the eNumCompanyResult values, with its text.
+        ''' </summary>
+        Private m_eCompanyResultField As eNumCompanyResult
+        Private m_szErrorField As String
+
+        Public Property m_eCompanyResult() As eNumCompanyResult
+            Get
+                Return Me.m_eCompanyResultField
+            End Get
+            Set(ByVal value As eNumCompanyResult)
+                Me.m_eCompanyResultField = value
+            End Set
+        End Property
+
+        Public Property m_szError() As String
+            Get
+                Return Me.m_szErrorField
+            End Get
+            Set(ByVal value As String)
+                Me.m_szErrorField = value
+            End Set
+        End Property
+
+    End Class
+
+    '''<remarks/>
+    <System.SerializableAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server1.vendor.example/"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.4927")> _
+    Public Class cImportResult
+
+        ''' <summary>
+        ''' The outcome of Import, carried the way cPreSalesBookingResult carries its status and text.
+        ''' </summary>
+        Private m_eErrorCodeField As eNumErrorStatus
+        Private m_szErrorField As String
+
+        Public Property m_eErrorCode() As eNumErrorStatus
+            Get
+                Return Me.m_eErrorCodeField
+            End Get
+            Set(ByVal value As eNumErrorStatus)
+                Me.m_eErrorCodeField = value
+            End Set
+        End Property
+
+        Public Property m_szError() As String
+            Get
+                Return Me.m_szErrorField
+            End Get
+            Set(ByVal value As String)
+                Me.m_szErrorField = value
+            End Set
+        End Property
+
+    End Class
+
+    '''<remarks/>
+    <System.SerializableAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server1.vendor.example/"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.4927")> _
+    Public Class cLastFileProcessed
+
+        ''' <summary>
+        ''' The last file received from one terminal: its name and the session it was sent for.
+        ''' </summary>
+        Private m_szFileNameField As String
+        Private m_lSessionNoField As Long
+
+        Public Property m_szFileName() As String
+            Get
+                Return Me.m_szFileNameField
+            End Get
+            Set(ByVal value As String)
+                Me.m_szFileNameField = value
+            End Set
+        End Property
+
+        Public Property m_lSessionNo() As Long
+            Get
+                Return Me.m_lSessionNoField
+            End Get
+            Set(ByVal value As Long)
+                Me.m_lSessionNoField = value
+            End Set
+        End Property
+
+    End Class
+
+    '''<remarks/>
+    <System.SerializableAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server1.vendor.example/"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.4927")> _
+    Public Class cSessionSalesRec
+
+        ''' <summary>
+        ''' One imported till session, with the values Import takes.
+        ''' </summary>
+        Private m_dtDateField As Date
+        Private m_lTillNoField As Long
+        Private m_lSessionNoField As Long
+
+        Public Property m_dtDate() As Date
+            Get
+                Return Me.m_dtDateField
+            End Get
+            Set(ByVal value As Date)
+                Me.m_dtDateField = value
+            End Set
+        End Property
+
+        Public Property m_lTillNo() As Long
+            Get
+                Return Me.m_lTillNoField
+            End Get
+            Set(ByVal value As Long)
+                Me.m_lTillNoField = value
+            End Set
+        End Property
+
+        Public Property m_lSessionNo() As Long
+            Get
+                Return Me.m_lSessionNoField
+            End Get
+            Set(ByVal value As Long)
+                Me.m_lSessionNoField = value
+            End Set
+        End Property
+
+    End Class
+
+    '''<remarks/>
+    <System.SerializableAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server1.vendor.example/"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.4927")> _
+    Public Class cLocationRec
+
+        Private m_szLocationCodeField As String
+        Private m_szDescriptionField As String
+
+        Public Property m_szLocationCode() As String
+            Get
+                Return Me.m_szLocationCodeField
+            End Get
+            Set(ByVal value As String)
+                Me.m_szLocationCodeField = value
+            End Set
+        End Property
+
+        Public Property m_szDescription() As String
+            Get
+                Return Me.m_szDescriptionField
+            End Get
+            Set(ByVal value As String)
+                Me.m_szDescriptionField = value
+            End Set
+        End Property
+
+    End Class
+
+    '''<remarks/>
+    <System.SerializableAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server1.vendor.example/"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.4927")> _
+    Public Class cCategoryRec
+
+        ''' <summary>
+        ''' The StockTaker_ records each carry a number and a description, like cReasonCodesRec.
+        ''' </summary>
+        Private m_lCategoryNoField As Long
+        Private m_szDescriptionField As String
+
+        Public Property m_lCategoryNo() As Long
+            Get
+                Return Me.m_lCategoryNoField
+            End Get
+            Set(ByVal value As Long)
+                Me.m_lCategoryNoField = value
+            End Set
+        End Property
+
+        Public Property m_szDescription() As String
+            Get
+                Return Me.m_szDescriptionField
+            End Get
+            Set(ByVal value As String)
+                Me.m_szDescriptionField = value
+            End Set
+        End Property
+
+    End Class
+
+    '''<remarks/>
+    <System.SerializableAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server1.vendor.example/"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.4927")> _
+    Public Class cSubCategoryRec
+
+        Private m_lSubCategoryNoField As Long
+        Private m_szDescriptionField As String
+
+        Public Property m_lSubCategoryNo() As Long
+            Get
+                Return Me.m_lSubCategoryNoField
+            End Get
+            Set(ByVal value As Long)
+                Me.m_lSubCategoryNoField = value
+            End Set
+        End Property
+
+        Public Property m_szDescription() As String
+            Get
+                Return Me.m_szDescriptionField
+            End Get
+            Set(ByVal value As String)
+                Me.m_szDescriptionField = value
+            End Set
+        End Property
+
+    End Class
+
+    '''<remarks/>
+    <System.SerializableAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server1.vendor.example/"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.4927")> _
+    Public Class cUnitsRec
+
+        Private m_lUnitNoField As Long
+        Private m_szDescriptionField As String
+
+        Public Property m_lUnitNo() As Long
+            Get
+                Return Me.m_lUnitNoField
+            End Get
+            Set(ByVal value As Long)
+                Me.m_lUnitNoField = value
+            End Set
+        End Property
+
+        Public Property m_szDescription() As String
+            Get
+                Return Me.m_szDescriptionField
+            End Get
+            Set(ByVal value As String)
+                Me.m_szDescriptionField = value
+            End Set
+        End Property
+
+    End Class
+
+    '''<remarks/>
+    <System.SerializableAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server1.vendor.example/"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.4927")> _
+    Public Class cSupplierRec
+
+        Private m_lSupplierNoField As Long
+        Private m_szDescriptionField As String
+
+        Public Property m_lSupplierNo() As Long
+            Get
+                Return Me.m_lSupplierNoField
+            End Get
+            Set(ByVal value As Long)
+                Me.m_lSupplierNoField = value
+            End Set
+        End Property
+
+        Public Property m_szDescription() As String
+            Get
+                Return Me.m_szDescriptionField
+            End Get
+            Set(ByVal value As String)
+                Me.m_szDescriptionField = value
+            End Set
+        End Property
+
+    End Class
+
+    '''<remarks/>
+    <System.SerializableAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server1.vendor.example/"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.4927")> _
+    Public Class cProductRec
+
+        Private m_lProductNoField As Long
+        Private m_szDescriptionField As String
+
+        Public Property m_lProductNo() As Long
+            Get
+                Return Me.m_lProductNoField
+            End Get
+            Set(ByVal value As Long)
+                Me.m_lProductNoField = value
+            End Set
+        End Property
+
+        Public Property m_szDescription() As String
+            Get
+                Return Me.m_szDescriptionField
+            End Get
+            Set(ByVal value As String)
+                Me.m_szDescriptionField = value
+            End Set
+        End Property
+
+    End Class
+
+    '''<remarks/>
+    <System.SerializableAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://server1.vendor.example/"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.4927")> _
+    Public Class cRecipieRec
+
+        Private m_lRecipieNoField As Long
+        Private m_szDescriptionField As String
+
+        Public Property m_lRecipieNo() As Long
+            Get
+                Return Me.m_lRecipieNoField
+            End Get
+            Set(ByVal value As Long)
+                Me.m_lRecipieNoField = value
+            End Set
+        End Property
+
+        Public Property m_szDescription() As String
+            Get
+                Return Me.m_szDescriptionField
+            End Get
+            Set(ByVal value As String)
+                Me.m_szDescriptionField = value
+            End Set
+        End Property
+
+    End Class
+
 End Namespace
