@@ -3,6 +3,9 @@
 ' and waits. Tests call Start themselves and fill the stand-ins' lists.
 Imports EposWebServices.EposDataImport
 Imports EposWebServices.FileImportService
+Imports EposWebServices.KXEpos
+Imports EposWebServices.LoyaltyWebService
+Imports EposWebServices.Pridenix
 
 Public Module Program
 
@@ -10,6 +13,9 @@ Public Module Program
 
     Public objEposDataImport As New EPOSDataImportStandIn()
     Public objFileImportService As New FileImportServiceStandIn()
+    Public objKxEPOS As New KxEPOSStandIn()
+    Public objLoyaltyWebService As New LoyaltyWebServiceStandIn()
+    Public objFhAPI As New fhAPIStandIn()
 
     Private m_lstEndpoints As New List(Of SoapEndpoint)
 
@@ -19,6 +25,12 @@ Public Module Program
         m_lstEndpoints.Add(New SoapEndpoint(GetType(EPOSDataImport), objEposDataImport, lstUrls(lstUrls.Count - 1)))
         lstUrls.Add(FileImportServiceUrl)
         m_lstEndpoints.Add(New SoapEndpoint(GetType(FileImportService), objFileImportService, FileImportServiceUrl))
+        lstUrls.Add(New KxEPOS().Url)
+        m_lstEndpoints.Add(New SoapEndpoint(GetType(KxEPOS), objKxEPOS, lstUrls(lstUrls.Count - 1)))
+        lstUrls.Add(New LoyaltyWebService().Url)
+        m_lstEndpoints.Add(New SoapEndpoint(GetType(LoyaltyWebService), objLoyaltyWebService, lstUrls(lstUrls.Count - 1)))
+        lstUrls.Add(New fhAPI().Url)
+        m_lstEndpoints.Add(New SoapEndpoint(GetType(fhAPI), objFhAPI, lstUrls(lstUrls.Count - 1)))
         Return lstUrls
     End Function
 
