@@ -6,6 +6,7 @@ Imports EposWebServices.FileImportService
 Imports EposWebServices.KXEpos
 Imports EposWebServices.LoyaltyWebService
 Imports EposWebServices.Pridenix
+Imports EposWebServices.RezLynx
 
 Public Module Program
 
@@ -16,6 +17,7 @@ Public Module Program
     Public objKxEPOS As New KxEPOSStandIn()
     Public objLoyaltyWebService As New LoyaltyWebServiceStandIn()
     Public objFhAPI As New fhAPIStandIn()
+    Public objRezLynx As New RezLynxStandIn()
 
     Private m_lstEndpoints As New List(Of SoapEndpoint)
 
@@ -31,6 +33,8 @@ Public Module Program
         m_lstEndpoints.Add(New SoapEndpoint(GetType(LoyaltyWebService), objLoyaltyWebService, lstUrls(lstUrls.Count - 1)))
         lstUrls.Add(New fhAPI().Url)
         m_lstEndpoints.Add(New SoapEndpoint(GetType(fhAPI), objFhAPI, lstUrls(lstUrls.Count - 1)))
+        lstUrls.Add(New RezLynxWebServicePortal().Url)
+        m_lstEndpoints.Add(New SoapEndpoint(GetType(RezLynxWebServicePortal), objRezLynx, lstUrls(lstUrls.Count - 1)))
         Return lstUrls
     End Function
 
