@@ -82,47 +82,18 @@ Public Class SoapEndpoint
         If objOperation Is Nothing Then Throw New InvalidOperationException("Unknown SOAPAction " & szAction)
         Dim arrParams() As ParameterInfo = objOperation.GetParameters()
         Dim typParams(arrParams.Length - 1) As Type
+        Dim lstOutIndex As New List(Of Integer)
         For i As Integer = 0 To arrParams.Length - 1
             typParams(i) = arrParams(i).ParameterType
+            If typParams(i).IsByRef Then lstOutIndex.Add(i)
         Next
         Dim objTarget As MethodInfo = m_objStandIn.GetType().GetMethod(objOperation.Name, typParams)
         If objTarget Is Nothing Then Throw New NotSupportedException("The stand-in does not serve " & objOperation.Name)
 
-        Dim objImporter As New XmlReflectionImporter(m_szBindingNs)
-        Dim lstIn As New List(Of XmlReflectionMember)
-        Dim lstOut As New List(Of XmlReflectionMember)
-        Dim lstOutIndex As New List(Of Integer)
-        If objOperation.ReturnType IsNot GetType(Void) Then
-            lstOut.Add(Member(objOperation.Name & "Result", objOperation.ReturnType, New XmlAttributes(objOperation.ReturnTypeCustomAttributes)))
-        End If
-        For i As Integer = 0 To arrParams.Length - 1
-            Dim typParam As Type = arrParams(i).ParameterType
-            If typParam.IsByRef Then typParam = typParam.GetElementType()
-            lstIn.Add(Member(arrParams(i).Name, typParam, New XmlAttributes(arrParams(i))))
-            If arrParams(i).ParameterType.IsByRef Then
-                lstOut.Add(Member(arrParams(i).Name, typParam, New XmlAttributes(arrParams(i))))
-                lstOutIndex.Add(i)
-            End If
-        Next
-        Dim szRequestName As String = If(String.IsNullOrEmpty(objAttr.RequestElementName), objOperation.Name, objAttr.RequestElementName)
-        Dim szResponseName As String = If(String.IsNullOrEmpty(objAttr.ResponseElementName), objOperation.Name & "Response", objAttr.ResponseElementName)
-        Dim objInMapping As XmlMembersMapping = objImporter.ImportMembersMapping(szRequestName, objAttr.RequestNamespace, lstIn.ToArray(), True)
-        Dim objOutMapping As XmlMembersMapping = objImporter.ImportMembersMapping(szResponseName, objAttr.ResponseNamespace, lstOut.ToArray(), True)
-
-        ' The SOAP header, where the operation names one, is read the same way without a wrapper.
         Dim objHeaderAttr As SoapHeaderAttribute = CType(Attribute.GetCustomAttribute(objOperation, GetType(SoapHeaderAttribute)), SoapHeaderAttribute)
-        Dim objHeaderMember As MemberInfo = Nothing
-        Dim objHeaderMapping As XmlMembersMapping = Nothing
-        If objHeaderAttr IsNot Nothing Then
-            objHeaderMember = m_typClient.GetMember(objHeaderAttr.MemberName)(0)
-            Dim typHeader As Type = CType(objHeaderMember, PropertyInfo).PropertyType
-            objHeaderMapping = objImporter.ImportMembersMapping(typHeader.Name, m_szBindingNs, New XmlReflectionMember() {Member(typHeader.Name, typHeader, New XmlAttributes())}, False)
-        End If
         Dim arrSerializers() As XmlSerializer = Nothing
         If Not m_dicSerializers.TryGetValue(szAction, arrSerializers) Then
-            Dim lstMappings As New List(Of XmlMapping) From {objInMapping, objOutMapping}
-            If objHeaderMapping IsNot Nothing Then lstMappings.Add(objHeaderMapping)
-            arrSerializers = XmlSerializer.FromMappings(lstMappings.ToArray())
+            arrSerializers = Serializers(objOperation, objAttr, objHeaderAttr)
             m_dicSerializers(szAction) = arrSerializers
         End If
 
@@ -146,6 +117,33 @@ Public Class SoapEndpoint
             lstValues.Add(arrArgs(i))
         Next
         Return Envelope(Sub(objWriter) arrSerializers(1).Serialize(objWriter, lstValues.ToArray()))
+    End Function
+
+    ' The request, the response and, where the operation names one, the SOAP header (read the same
+    ' way without a wrapper), mapped from the client's own method.
+    Private Function Serializers(ByVal objOperation As MethodInfo, ByVal objAttr As SoapDocumentMethodAttribute, ByVal objHeaderAttr As SoapHeaderAttribute) As XmlSerializer()
+        Dim objImporter As New XmlReflectionImporter(m_szBindingNs)
+        Dim lstIn As New List(Of XmlReflectionMember)
+        Dim lstOut As New List(Of XmlReflectionMember)
+        If objOperation.ReturnType IsNot GetType(Void) Then
+            lstOut.Add(Member(objOperation.Name & "Result", objOperation.ReturnType, New XmlAttributes(objOperation.ReturnTypeCustomAttributes)))
+        End If
+        For Each objParam As ParameterInfo In objOperation.GetParameters()
+            Dim typParam As Type = objParam.ParameterType
+            If typParam.IsByRef Then typParam = typParam.GetElementType()
+            lstIn.Add(Member(objParam.Name, typParam, New XmlAttributes(objParam)))
+            If objParam.ParameterType.IsByRef Then lstOut.Add(Member(objParam.Name, typParam, New XmlAttributes(objParam)))
+        Next
+        Dim szRequestName As String = If(String.IsNullOrEmpty(objAttr.RequestElementName), objOperation.Name, objAttr.RequestElementName)
+        Dim szResponseName As String = If(String.IsNullOrEmpty(objAttr.ResponseElementName), objOperation.Name & "Response", objAttr.ResponseElementName)
+        Dim lstMappings As New List(Of XmlMapping)
+        lstMappings.Add(objImporter.ImportMembersMapping(szRequestName, objAttr.RequestNamespace, lstIn.ToArray(), True))
+        lstMappings.Add(objImporter.ImportMembersMapping(szResponseName, objAttr.ResponseNamespace, lstOut.ToArray(), True))
+        If objHeaderAttr IsNot Nothing Then
+            Dim typHeader As Type = m_typClient.GetProperty(objHeaderAttr.MemberName).PropertyType
+            lstMappings.Add(objImporter.ImportMembersMapping(typHeader.Name, m_szBindingNs, New XmlReflectionMember() {Member(typHeader.Name, typHeader, New XmlAttributes())}, False))
+        End If
+        Return XmlSerializer.FromMappings(lstMappings.ToArray())
     End Function
 
     Private Shared Function Member(ByVal szName As String, ByVal typMember As Type, ByVal objAttrs As XmlAttributes) As XmlReflectionMember
