@@ -19,23 +19,20 @@ Public Module Program
     Public objFhAPI As New fhAPIStandIn()
     Public objRezLynx As New RezLynxStandIn()
 
-    Private m_lstEndpoints As New List(Of SoapEndpoint)
-
     Public Function Start() As List(Of String)
-        Dim lstUrls As New List(Of String)
-        lstUrls.Add(New EPOSDataImport().Url)
-        m_lstEndpoints.Add(New SoapEndpoint(GetType(EPOSDataImport), objEposDataImport, lstUrls(lstUrls.Count - 1)))
-        lstUrls.Add(FileImportServiceUrl)
-        m_lstEndpoints.Add(New SoapEndpoint(GetType(FileImportService), objFileImportService, FileImportServiceUrl))
-        lstUrls.Add(New KxEPOS().Url)
-        m_lstEndpoints.Add(New SoapEndpoint(GetType(KxEPOS), objKxEPOS, lstUrls(lstUrls.Count - 1)))
-        lstUrls.Add(New LoyaltyWebService().Url)
-        m_lstEndpoints.Add(New SoapEndpoint(GetType(LoyaltyWebService), objLoyaltyWebService, lstUrls(lstUrls.Count - 1)))
-        lstUrls.Add(New fhAPI().Url)
-        m_lstEndpoints.Add(New SoapEndpoint(GetType(fhAPI), objFhAPI, lstUrls(lstUrls.Count - 1)))
-        lstUrls.Add(New RezLynxWebServicePortal().Url)
-        m_lstEndpoints.Add(New SoapEndpoint(GetType(RezLynxWebServicePortal), objRezLynx, lstUrls(lstUrls.Count - 1)))
-        Return lstUrls
+        Return New List(Of String) From {
+            Serve(GetType(EPOSDataImport), objEposDataImport, New EPOSDataImport().Url),
+            Serve(GetType(FileImportService), objFileImportService, FileImportServiceUrl),
+            Serve(GetType(KxEPOS), objKxEPOS, New KxEPOS().Url),
+            Serve(GetType(LoyaltyWebService), objLoyaltyWebService, New LoyaltyWebService().Url),
+            Serve(GetType(fhAPI), objFhAPI, New fhAPI().Url),
+            Serve(GetType(RezLynxWebServicePortal), objRezLynx, New RezLynxWebServicePortal().Url)}
+    End Function
+
+    ' The endpoint's listener thread keeps it serving for the life of the process.
+    Private Function Serve(ByVal typClient As Type, ByVal objStandIn As Object, ByVal szUrl As String) As String
+        Dim objEndpoint As New SoapEndpoint(typClient, objStandIn, szUrl)
+        Return szUrl
     End Function
 
     Public Sub Main()

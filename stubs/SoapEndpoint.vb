@@ -32,10 +32,6 @@ Public Class SoapEndpoint
         objThread.Start()
     End Sub
 
-    Public Sub [Stop]()
-        m_objListener.Close()
-    End Sub
-
     Private Sub Listen()
         Do While m_objListener.IsListening
             Dim objContext As HttpListenerContext
