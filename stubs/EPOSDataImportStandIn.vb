@@ -120,7 +120,7 @@ Public Class EPOSDataImportStandIn
     Public Function ReceivePosLinkFilev2(ByVal sCompanyCode As String, ByVal sLocation As String, ByVal iTerminalNo As Integer, ByVal iDay As Integer, ByVal iMonth As Integer, ByVal iYear As Integer, ByVal sFileName As String, ByVal arrBuff() As Byte, ByVal lDataLength As Long, ByVal bDeleteFirst As Boolean, ByVal lSessionNo As Long) As eNumReturnStatus
         Dim objResult As New eNumReturnStatus()
         If Store(sCompanyCode & "|" & sLocation & "|" & iTerminalNo, sFileName, arrBuff, lDataLength, bDeleteFirst, objResult.m_szMessage) Then
-            m_dicFileSessions(sFileName) = lSessionNo
+            m_dicFileSessions(sCompanyCode & "|" & sLocation & "|" & iTerminalNo & "|" & sFileName) = lSessionNo
         Else
             objResult.m_eErrorCode = eNumErrorStatus.eError
         End If
@@ -138,7 +138,7 @@ Public Class EPOSDataImportStandIn
         Dim lstFiles As List(Of KeyValuePair(Of String, Byte())) = Nothing
         If m_dicFiles.TryGetValue(sCompanyCode & "|" & sLocation & "|" & iTerminalNo, lstFiles) AndAlso lstFiles.Count > 0 Then
             objResult.m_szFileName = lstFiles(lstFiles.Count - 1).Key
-            m_dicFileSessions.TryGetValue(objResult.m_szFileName, objResult.m_lSessionNo)
+            m_dicFileSessions.TryGetValue(sCompanyCode & "|" & sLocation & "|" & iTerminalNo & "|" & objResult.m_szFileName, objResult.m_lSessionNo)
         End If
         Return objResult
     End Function
@@ -195,7 +195,7 @@ Public Class EPOSDataImportStandIn
     Public Function AddKVStats(ByVal objStatRec As cKVStatRec) As eNumReturnStatus
         If objStatRec.m_bDeleteAllFirst Then m_lstKVStats.RemoveAll(Function(objRec) objRec.m_szCompanyCode = objStatRec.m_szCompanyCode AndAlso objRec.m_szLocationCode = objStatRec.m_szLocationCode)
         m_lstKVStats.Add(objStatRec)
-        Return New eNumReturnStatus() With {.m_szMessage = m_lstKVStats.FindAll(Function(objRec) objRec.m_szLocationCode = objStatRec.m_szLocationCode).Count & " rows"}
+        Return New eNumReturnStatus() With {.m_szMessage = m_lstKVStats.FindAll(Function(objRec) objRec.m_szCompanyCode = objStatRec.m_szCompanyCode AndAlso objRec.m_szLocationCode = objStatRec.m_szLocationCode).Count & " rows"}
     End Function
 
     Public Function AddKVStatsDetail(ByVal objStatHeaderRec As cKVStatHeaderRec, ByVal arrStatDetailRecs() As cKVStatDetailRec) As eNumReturnStatus

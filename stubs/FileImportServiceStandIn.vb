@@ -18,7 +18,7 @@ Public Class FileImportServiceStandIn
     Public Products As New List(Of ProductStruct)
     Public Emails As New List(Of KeyValuePair(Of String, Byte()))
 
-    Private m_objEmailBuffer As New IO.MemoryStream()
+    Private m_dicEmailBuffers As New Dictionary(Of String, IO.MemoryStream)
     Private m_lstRequests As New List(Of cSentUpdateRequest)
     Private m_lstRemoved As New List(Of String)
     Private m_dicImports As New Dictionary(Of String, Byte())
@@ -61,24 +61,26 @@ Public Class FileImportServiceStandIn
         Return objResult
     End Function
 
-    ' The blocks of one file arrive in order; each must start where the last one ended.
+    ' The blocks of one file arrive in order; each must start where the last one of that till's file ended.
     Public Function EmailFile(ByVal szPassword As String, ByVal szCompanyCode As String, ByVal szLocation As String, ByVal szSubject As String, ByVal szBody As String, ByVal szFileName As String, ByVal arrBuff() As Byte, ByVal lCompleteDataLen As Long, ByVal lStartBytePos As Long, ByVal bLastBlock As Boolean) As cResult
         Dim objResult As New cResult()
-        If lStartBytePos = 0 Then m_objEmailBuffer.SetLength(0)
-        If lStartBytePos <> m_objEmailBuffer.Length Then
+        Dim szKey As String = szCompanyCode & "|" & szLocation & "|" & szFileName
+        If lStartBytePos = 0 OrElse Not m_dicEmailBuffers.ContainsKey(szKey) Then m_dicEmailBuffers(szKey) = New IO.MemoryStream()
+        Dim objBuffer As IO.MemoryStream = m_dicEmailBuffers(szKey)
+        If lStartBytePos <> objBuffer.Length Then
             objResult.m_bError = True
-            objResult.m_szError = "Block starts at " & lStartBytePos & " but " & m_objEmailBuffer.Length & " bytes were received"
+            objResult.m_szError = "Block starts at " & lStartBytePos & " but " & objBuffer.Length & " bytes were received"
             Return objResult
         End If
-        If arrBuff IsNot Nothing Then m_objEmailBuffer.Write(arrBuff, 0, arrBuff.Length)
+        If arrBuff IsNot Nothing Then objBuffer.Write(arrBuff, 0, arrBuff.Length)
         If bLastBlock Then
-            If m_objEmailBuffer.Length <> lCompleteDataLen Then
+            If objBuffer.Length <> lCompleteDataLen Then
                 objResult.m_bError = True
-                objResult.m_szError = "Received " & m_objEmailBuffer.Length & " of " & lCompleteDataLen & " bytes"
+                objResult.m_szError = "Received " & objBuffer.Length & " of " & lCompleteDataLen & " bytes"
             Else
-                Emails.Add(New KeyValuePair(Of String, Byte())(szFileName, m_objEmailBuffer.ToArray()))
+                Emails.Add(New KeyValuePair(Of String, Byte())(szFileName, objBuffer.ToArray()))
             End If
-            m_objEmailBuffer.SetLength(0)
+            objBuffer.SetLength(0)
         End If
         Return objResult
     End Function

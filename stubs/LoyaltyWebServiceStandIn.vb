@@ -62,7 +62,7 @@ Public Class LoyaltyWebServiceStandIn
                 Dim szValue As String = CStr(CallByName(objCustomer, objOption.m_szFieldName, CallType.Get))
                 bMatch = bMatch AndAlso szValue IsNot Nothing AndAlso szValue.StartsWith(objOption.m_szSearchVal, StringComparison.OrdinalIgnoreCase)
             Next
-            If bMatch Then lstFound.Add(New cCustomerSearchRec() With {.m_szTitle = objCustomer.Title, .m_szForename = objCustomer.Forename, .m_szSurname = objCustomer.Surname, .m_szPostCode = objCustomer.PostCode, .m_szEmail = objCustomer.Email, .m_szCardNo = objCustomer.CardNo})
+            If bMatch Then lstFound.Add(New cCustomerSearchRec() With {.m_szTitle = objCustomer.Title, .m_szForename = objCustomer.Forename, .m_szSurname = objCustomer.Surname, .m_szAddress1 = objCustomer.Address1, .m_szAddress2 = objCustomer.Address2, .m_szAddress3 = objCustomer.Address3, .m_szAddress4 = objCustomer.Address4, .m_szPostCode = objCustomer.PostCode, .m_dtDateOfBirth = objCustomer.DateOfBirth, .m_szTelephoneNo = objCustomer.TelephoneNo, .m_szMobileNo = objCustomer.MobileNo, .m_szEmail = objCustomer.Email, .m_szCompanyName = objCustomer.CompanyName, .m_szCardNo = objCustomer.CardNo})
         Next
         Return lstFound.ToArray()
     End Function
@@ -80,6 +80,7 @@ Public Class LoyaltyWebServiceStandIn
             objResult.SchemeDetails = GetLoyaltyScheme(sCompanyCode, lUsedSchemeNo)
             objResult.CustomerDetails = m_dicCustomers(lCustomer)
             m_dicCustomers(lCustomer).CardNo = szCardNo
+            Changed(m_dicCustomers(lCustomer))
         End If
         If objResult.szError IsNot Nothing Then m_szLastError = objResult.szError
         Return objResult
@@ -152,7 +153,7 @@ Public Class LoyaltyWebServiceStandIn
         Dim objCard As CardStruct = FindCard(szCardNo)
         If objCard Is Nothing Then Return RedeemError("Card " & szCardNo & " not found")
         Dim objScheme As SchemeStruct = GetLoyaltyScheme(sCompanyCode, objCard.SchemeNo)
-        Dim lUsed As Long = CLng(Math.Ceiling(If(objScheme.RedValue > 0, dCashTotalRedeemed / objScheme.RedValue, dCashTotalRedeemed)))
+        Dim lUsed As Long = CLng(Math.Ceiling(Math.Round(If(objScheme.RedValue > 0, dCashTotalRedeemed / objScheme.RedValue, dCashTotalRedeemed), 6)))
         If lUsed > m_dicPoints(szCardNo) Then Return RedeemError("Card " & szCardNo & " holds " & m_dicPoints(szCardNo) & " points, " & lUsed & " needed")
         m_dicPoints(szCardNo) -= lUsed
         Return New RedeemStruct() With {.lPointsUsed = lUsed, .dCashUsed = dCashTotalRedeemed}
@@ -210,6 +211,7 @@ Public Class LoyaltyWebServiceStandIn
     Public Function TopUpCash(ByVal sCompanyCode As String, ByVal lCustomer As Long, ByVal dCashVal As Double) As Boolean
         If Not m_dicCustomers.ContainsKey(lCustomer) Then Return Refuse("Customer " & lCustomer & " not found")
         m_dicCustomers(lCustomer).CashValue += dCashVal
+        Changed(m_dicCustomers(lCustomer))
         Return True
     End Function
 

@@ -69,7 +69,7 @@ Public Class RezLynxStandIn
 
     Public Function diag_SessionCount(ByVal SessionID As String, ByRef iResult As Integer) As cResponse
         If Check(SessionID) IsNot Nothing Then Return Check(SessionID)
-        iResult = m_dicSessions.Count
+        iResult = New List(Of Date)(m_dicSessions.Values).FindAll(Function(dtExpires) dtExpires >= Date.Now).Count
         Return New cResponse()
     End Function
 
@@ -80,7 +80,7 @@ Public Class RezLynxStandIn
     End Function
 
     Public Function Diagnostics() As String()
-        Return New String() {"Sessions: " & m_dicSessions.Count, "Rooms: " & Rooms.Count, "Reservations: " & m_lstReservations.Count}
+        Return New String() {"Sessions: " & New List(Of Date)(m_dicSessions.Values).FindAll(Function(dtExpires) dtExpires >= Date.Now).Count, "Rooms: " & Rooms.Count, "Reservations: " & m_lstReservations.Count}
     End Function
 
     Public Function pmsdev_HeartBeat(ByVal SessionID As String, ByVal strDeviceParam As String, ByVal strClientLanIPAddress As String, ByVal strClientLanName As String, ByRef objHeartBeat As cpmsdev_HeartBeat) As cResponse

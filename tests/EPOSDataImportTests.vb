@@ -64,8 +64,11 @@ Public Class EPOSDataImportTests
         Assert.Contains("J3_1.txt", objJournal.m_szMessage)
         Dim objLast As cLastFileProcessed = m_objClient.GetLastRec("E4", "L4", 3, 0)
         Assert.Equal("J3_1.txt", objLast.m_szFileName)
-        Assert.Equal(2L, m_objClient.ProcessCount())
-        Assert.Equal(2L, m_objClient.ClearAllTempFiles().lFilesDeleted)
+        m_objClient.ReceivePosLinkFilev2("E4", "L4", 1, 2, 1, 2026, "SALES.DAT", arrFile, arrFile.Length, True, 501)
+        m_objClient.ReceivePosLinkFilev2("E4", "L4", 2, 2, 1, 2026, "SALES.DAT", arrFile, arrFile.Length, True, 777)
+        Assert.Equal(501L, m_objClient.GetLastRec("E4", "L4", 1, 0).m_lSessionNo)
+        Assert.Equal(4L, m_objClient.ProcessCount())
+        Assert.Equal(4L, m_objClient.ClearAllTempFiles().lFilesDeleted)
         Assert.Equal(0L, m_objClient.ProcessCount())
     End Sub
 
@@ -86,6 +89,7 @@ Public Class EPOSDataImportTests
         m_objClient.AddKVStats(objStat)
         objStat.m_bDeleteAllFirst = False
         Assert.Equal("2 rows", m_objClient.AddKVStats(objStat).m_szMessage)
+        Assert.Equal("1 rows", m_objClient.AddKVStats(New cKVStatRec() With {.m_szCompanyCode = "E7B", .m_szLocationCode = "L7", .m_bDeleteAllFirst = True}).m_szMessage)
         Dim arrDetails() As cKVStatDetailRec = {New cKVStatDetailRec() With {.m_lLineNo = 1}, New cKVStatDetailRec() With {.m_lLineNo = 2}, New cKVStatDetailRec() With {.m_lLineNo = 3}}
         Assert.Equal("3 rows", m_objClient.AddKVStatsDetail(New cKVStatHeaderRec() With {.m_szCompanyCode = "E7", .m_lOrderNo = 9}, arrDetails).m_szMessage)
     End Sub

@@ -24,9 +24,12 @@ Public Class FileImportServiceTests
         Assert.Contains(m_objClient.ListRequests(), Function(objRequest) objRequest.m_szCompany = "F1" AndAlso objRequest.m_lTillNo = 4)
 
         Dim arrFile() As Byte = System.Text.Encoding.ASCII.GetBytes("Z report")
+        Dim arrOther() As Byte = System.Text.Encoding.ASCII.GetBytes("BBBBbbbb")
         Assert.False(m_objClient.EmailFile("pw", "F1", "L1", "Z", "body", "z.txt", arrFile.Take(3).ToArray(), arrFile.Length, 0, False).m_bError)
+        Assert.False(m_objClient.EmailFile("pw", "F1", "L1B", "Z", "body", "b.txt", arrOther.Take(4).ToArray(), arrOther.Length, 0, False).m_bError)
         Assert.False(m_objClient.EmailFile("pw", "F1", "L1", "Z", "body", "z.txt", arrFile.Skip(3).ToArray(), arrFile.Length, 3, True).m_bError)
-        Assert.Equal("Z report", System.Text.Encoding.ASCII.GetString(objFileImportService.Emails.Last().Value))
+        Assert.False(m_objClient.EmailFile("pw", "F1", "L1B", "Z", "body", "b.txt", arrOther.Skip(4).ToArray(), arrOther.Length, 4, True).m_bError)
+        Assert.Equal({"Z report", "BBBBbbbb"}, objFileImportService.Emails.Skip(objFileImportService.Emails.Count - 2).Select(Function(objEmail) System.Text.Encoding.ASCII.GetString(objEmail.Value)))
     End Sub
 
     <Fact>

@@ -20,11 +20,12 @@ Public Class LoyaltyWebServiceTests
         Assert.Equal("Baker", objCustomer.Surname)
         objCustomer.PostCode = "LS1 4AB"
         objCustomer.Email = "tom@example.test"
+        objCustomer.Address1 = "1 High St"
         Assert.True(m_objClient.UpdateCustomerDetails("LOY", objCustomer, "C1001"))
         Assert.Equal("LS1 4AB", m_objClient.GetCustomerDetails("LOY", 1001).PostCode)
         Assert.Contains(m_objClient.GetSearchFields("LOY", "L1", 1), Function(objField) objField.m_szFieldName = "PostCode")
         Dim arrFound() As cCustomerSearchRec = m_objClient.CustomerSearch("LOY", "L1", 1, {New cSearchOptions() With {.m_szFieldName = "Surname", .m_szSearchVal = "bak"}, New cSearchOptions() With {.m_szFieldName = "PostCode", .m_szSearchVal = "LS1"}})
-        Assert.Equal("tom@example.test", Assert.Single(arrFound).m_szEmail)
+        Assert.Equal({"tom@example.test", "1 High St", "Acme"}, {Assert.Single(arrFound).m_szEmail, arrFound(0).m_szAddress1, arrFound(0).m_szCompanyName})
     End Sub
 
     <Fact>
@@ -64,6 +65,10 @@ Public Class LoyaltyWebServiceTests
         Assert.Equal(10L, objUse.lPointsUsed)
         Assert.True(m_objClient.UpdateLoyaltyPoints("LOY", 3001, "C3001", 20))
         Assert.Equal(25L, m_objClient.PosLinkUsePointsV3("LOY", "C3001", 2.5, 1, 1, 2026).lPointsUsed)
+        objLoyaltyWebService.Schemes.Add(New SchemeStruct() With {.SchemeNo = 32, .RedValue = 0.01})
+        NewMemberWithCard(3002, "C3002", 32)
+        m_objClient.UpdateLoyaltyPoints("LOY", 3002, "C3002", 28)
+        Assert.Equal(28L, m_objClient.PosLinkUsePointsV3("LOY", "C3002", 0.28, 1, 1, 2026).lPointsUsed)
     End Sub
 
     <Fact>
@@ -113,6 +118,10 @@ Public Class LoyaltyWebServiceTests
         Assert.Equal(8001L, Assert.Single(m_objClient.GetUpdated_Customers("LOY", "MASTER8")).Customer)
         Assert.Equal("C8001", Assert.Single(m_objClient.GetUpdated_Cards("LOY", "MASTER8")).CardNo)
         Assert.Empty(m_objClient.GetUpdated_Customers("LOY", "MASTER8"))
+        m_objClient.AddNewCard("LOY", "L1", 8001, "C8002", 0, 0, "")
+        Assert.Equal("C8002", Assert.Single(m_objClient.GetUpdated_Customers("LOY", "MASTER8")).CardNo)
+        m_objClient.TopUpCash("LOY", 8001, 5)
+        Assert.Equal(5.0, Assert.Single(m_objClient.GetUpdated_Customers("LOY", "MASTER8")).CashValue)
     End Sub
 
     <Fact>

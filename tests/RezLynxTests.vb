@@ -31,13 +31,19 @@ Public Class RezLynxTests
         Dim iCount As Integer
         m_objClient.diag_SessionCount(szSession, iCount)
         Assert.True(iCount >= 2)
+        objRezLynx.SessionSeconds = -1
+        m_objClient.LogIn("SITE1", 1, "OP1", "pw", Nothing)
+        objRezLynx.SessionSeconds = 1200
+        Dim iAlive As Integer
+        m_objClient.diag_SessionCount(szSession, iAlive)
+        Assert.Equal(iCount, iAlive)
         Dim lTimeToLive As Long
         m_objClient.diag_TimeToLive(szSession, lTimeToLive)
         Assert.InRange(lTimeToLive, 1100, 1200)
         Dim objBeat As cpmsdev_HeartBeat = Nothing
         Assert.Equal(0, m_objClient.pmsdev_HeartBeat(szSession, "TILL7", "127.0.0.1", "till7", objBeat).ExceptionCode)
         Assert.Equal("TILL7", objBeat.strDeviceParam)
-        Assert.Contains(m_objClient.Diagnostics(), Function(szLine) szLine.StartsWith("Sessions: "))
+        Assert.Contains("Sessions: " & iCount, m_objClient.Diagnostics())
         Assert.Equal(0, m_objClient.LogOut(szSession).ExceptionCode)
         Assert.Equal(RezLynxStandIn.iUnknownSession, m_objClient.diag_SessionCount(szSession, iCount).ExceptionCode)
     End Sub
