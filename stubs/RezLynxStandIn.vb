@@ -69,7 +69,7 @@ Public Class RezLynxStandIn
 
     Public Function diag_SessionCount(ByVal SessionID As String, ByRef iResult As Integer) As cResponse
         If Check(SessionID) IsNot Nothing Then Return Check(SessionID)
-        iResult = New List(Of Date)(m_dicSessions.Values).FindAll(Function(dtExpires) dtExpires >= Date.Now).Count
+        iResult = LiveSessions()
         Return New cResponse()
     End Function
 
@@ -80,7 +80,7 @@ Public Class RezLynxStandIn
     End Function
 
     Public Function Diagnostics() As String()
-        Return New String() {"Sessions: " & New List(Of Date)(m_dicSessions.Values).FindAll(Function(dtExpires) dtExpires >= Date.Now).Count, "Rooms: " & Rooms.Count, "Reservations: " & m_lstReservations.Count}
+        Return New String() {"Sessions: " & LiveSessions(), "Rooms: " & Rooms.Count, "Reservations: " & m_lstReservations.Count}
     End Function
 
     Public Function pmsdev_HeartBeat(ByVal SessionID As String, ByVal strDeviceParam As String, ByVal strClientLanIPAddress As String, ByVal strClientLanName As String, ByRef objHeartBeat As cpmsdev_HeartBeat) As cResponse
@@ -88,6 +88,11 @@ Public Class RezLynxStandIn
         m_dicSessions(SessionID) = Date.Now.AddSeconds(SessionSeconds)
         objHeartBeat = New cpmsdev_HeartBeat() With {.strDeviceParam = strDeviceParam, .dtServerTime = Date.Now}
         Return New cResponse()
+    End Function
+
+    ' The sessions not yet expired; Check answers every other one as unknown.
+    Private Function LiveSessions() As Integer
+        Return New List(Of Date)(m_dicSessions.Values).FindAll(Function(dtExpires) dtExpires >= Date.Now).Count
     End Function
 
     Private Function Check(ByVal SessionID As String) As cResponse
